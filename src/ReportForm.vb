@@ -1,0 +1,239 @@
+Imports CrystalDecisions
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.CrystalReports.Engine
+
+Public Class ReportForm
+    Inherits System.Windows.Forms.Form
+
+    Public UserDEP As String = "normal"
+
+    ''' <summary>
+    ''' Converts the masked "dd/MM/yyyy" text to "yyyy-MM-dd" by fixed character positions, e.g.
+    ''' "05/03/2566" gives "2566-03-05". The year digits are copied unchanged. Empty input gives "",
+    ''' and text shorter than 10 characters makes Substring throw, which also returns "".
+    ''' </summary>
+    Private Function ThaiDate2DBDate(ByVal ThDate As String) As String
+        If ThDate = "" Then
+            Return ""
+        Else
+            Dim D, M, Y As String
+            Try
+                D = ThDate.Substring(0, 2)
+                M = ThDate.Substring(3, 2)
+                Y = ThDate.Substring(6, 4)
+                Return Y & "-" & M & "-" & D
+
+            Catch ex As Exception
+                Return ""
+            End Try
+        End If
+    End Function
+
+    Private Sub BindAssetGroup()
+        Try
+            sqlconn.Open()
+            Dim cmd1 As System.Data.SqlClient.SqlCommand = sqlconn.CreateCommand
+            cmd1.CommandText = "select asset_group, asset_group_desc " & _
+                                      "from soldevo_group "
+
+            Dim tmp = New DataTable
+            Dim da = New SqlClient.SqlDataAdapter
+            da.SelectCommand = cmd1
+            da.Fill(tmp)
+            ' Row 0 is a blank code shown as "[Null]", so the user can clear the group filter. Its
+            ' empty code becomes "0" in BtnPreview_Click.
+            Dim newRow1 As DataRow = tmp.NewRow()
+            newRow1("asset_group") = ""
+            newRow1("asset_group_desc") = "[Null]"
+            tmp.Rows.InsertAt(newRow1, 0)
+            Me.LueAssetGroup.Properties.DataSource = tmp
+            ' Only the two columns created in the designer exist, so these indexes must stay 0 and
+            ' 1.
+            Me.LueAssetGroup.Properties.Columns(0).FieldName = "asset_group"
+            Me.LueAssetGroup.Properties.Columns(1).FieldName = "asset_group_desc"
+            ' Display and value are both the code, so LueAssetGroup.Text is the group code passed
+            ' to the report.
+            Me.LueAssetGroup.Properties.DisplayMember = "asset_group"
+            Me.LueAssetGroup.Properties.ValueMember = "asset_group"
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            ' Runs on both success and failure, so sqlconn is closed again before BindDepartment
+            ' opens it.
+            sqlconn.Close()
+        End Try
+    End Sub
+
+    Private Sub BindDepartment()
+        Try
+            sqlconn.Open()
+            Dim cmd1 As System.Data.SqlClient.SqlCommand = sqlconn.CreateCommand
+            cmd1.CommandText = "select department_id, department_name from soldevo_department"
+
+
+            Dim tmp = New DataTable
+            Dim da = New SqlClient.SqlDataAdapter
+            da.SelectCommand = cmd1
+            da.Fill(tmp)
+            ' Same blank first row as the group list. Choosing it sends "0" as DepartmentCode.
+            Dim newRow1 As DataRow = tmp.NewRow()
+            newRow1("department_id") = ""
+            newRow1("department_name") = "[Null]"
+            tmp.Rows.InsertAt(newRow1, 0)
+            Me.LueDepartCode.Properties.DataSource = tmp
+            Me.LueDepartCode.Properties.Columns(0).FieldName = "department_id"
+            Me.LueDepartCode.Properties.Columns(1).FieldName = "department_name"
+            Me.LueDepartCode.Properties.DisplayMember = "department_id"
+            Me.LueDepartCode.Properties.ValueMember = "department_id"
+            ' The Finally block still runs after this Return and closes the connection.
+            Return
+        Catch exc As Exception
+            MsgBox(exc.Message)
+        Finally
+            sqlconn.Close()
+        End Try
+    End Sub
+
+    Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
+        Dim _paramFields As CrystalDecisions.Shared.ParameterFields = New CrystalDecisions.Shared.ParameterFields()
+
+        Dim objSettingParams(20) As CrystalDecisions.Shared.ParameterField
+
+        Dim objSettingValue(20) As CrystalDecisions.Shared.ParameterDiscreteValue
+
+        Dim objSettingReport As New asset_report()
+
+        objSettingParams(0) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(0).ParameterFieldName = "AssetType"
+        objSettingValue(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        ' Empty filters are sent as "0", except AssetName, which stays "". The report must treat
+        ' those values as "all", as the note in Label3 tells users.
+        objSettingValue(0).Value = IIf(TbxAssetType.Text = "", "0", TbxAssetType.Text)
+        objSettingParams(0).CurrentValues.Add(objSettingValue(0))
+        _paramFields.Add(objSettingParams(0))
+
+        objSettingParams(1) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(1).ParameterFieldName = "AcCode"
+        objSettingValue(1) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(1).Value = IIf(TbxACCode.Text = "", "0", TbxACCode.Text)
+        objSettingParams(1).CurrentValues.Add(objSettingValue(1))
+        _paramFields.Add(objSettingParams(1))
+
+        objSettingParams(2) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(2).ParameterFieldName = "AssetCode"
+        objSettingValue(2) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(2).Value = IIf(LueAssetGroup.Text = "", "0", LueAssetGroup.Text)
+        objSettingParams(2).CurrentValues.Add(objSettingValue(2))
+        _paramFields.Add(objSettingParams(2))
+
+        objSettingParams(3) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(3).ParameterFieldName = "BDate"
+        objSettingValue(3) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        ' BDate and EDate take the converted yyyy-MM-dd text. An empty or too-short date is sent
+        ' as "".
+        objSettingValue(3).Value = ThaiDate2DBDate(TbxBuyDateFrom.Text)
+        objSettingParams(3).CurrentValues.Add(objSettingValue(3))
+        _paramFields.Add(objSettingParams(3))
+
+        objSettingParams(4) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(4).ParameterFieldName = "EDate"
+        objSettingValue(4) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(4).Value = ThaiDate2DBDate(TbxBuyDateTo.Text)
+        objSettingParams(4).CurrentValues.Add(objSettingValue(4))
+        _paramFields.Add(objSettingParams(4))
+
+        objSettingParams(5) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(5).ParameterFieldName = "DepartmentCode"
+        objSettingValue(5) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(5).Value = IIf(LueDepartCode.Text = "", "0", LueDepartCode.Text)
+        objSettingParams(5).CurrentValues.Add(objSettingValue(5))
+        _paramFields.Add(objSettingParams(5))
+
+        objSettingParams(6) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(6).ParameterFieldName = "AcCodeTo"
+        objSettingValue(6) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(6).Value = IIf(TbxACCodeTo.Text = "", "0", TbxACCodeTo.Text)
+        objSettingParams(6).CurrentValues.Add(objSettingValue(6))
+        _paramFields.Add(objSettingParams(6))
+
+        objSettingParams(7) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(7).ParameterFieldName = "AssetName"
+        objSettingValue(7) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(7).Value = IIf(tbxAssetName.Text = "", "", tbxAssetName.Text)
+        objSettingParams(7).CurrentValues.Add(objSettingValue(7))
+        _paramFields.Add(objSettingParams(7))
+
+        objSettingParams(8) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(8).ParameterFieldName = "BeginDate"
+        objSettingValue(8) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        ' BeginDate and EndDate take the typed text exactly as entered, without conversion.
+        objSettingValue(8).Value = TbxBuyDateFrom.Text
+        objSettingParams(8).CurrentValues.Add(objSettingValue(8))
+        _paramFields.Add(objSettingParams(8))
+
+        objSettingParams(9) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(9).ParameterFieldName = "EndDate"
+        objSettingValue(9) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objSettingValue(9).Value = TbxBuyDateTo.Text
+        objSettingParams(9).CurrentValues.Add(objSettingValue(9))
+        _paramFields.Add(objSettingParams(9))
+
+        CrystalReportViewer1.ParameterFieldInfo = _paramFields
+        ' The parameter names above must match the ones defined in asset_report, or the viewer
+        ' will not bind them.
+        CrystalReportViewer1.ReportSource = objSettingReport
+
+        ' Index 0 is the first logon entry of the report just assigned. The report needs at least
+        ' one, or this line throws.
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.ServerName = CFDataSource
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.DatabaseName = CFDatabase
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.UserID = CFUser
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = "YOUR_PASSWORD"
+        CrystalReportViewer1.Refresh()
+    End Sub
+
+    Private Sub ReportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Set before binding, because both bind methods open sqlconn with this string.
+        sqlconn.ConnectionString = GetSqlConnString()
+        BindAssetGroup()
+        BindDepartment()
+
+        ' Any UserDEP value other than "normal", set before Load, leaves the department
+        ' selectable. The lists are bound first so this Text can match a row in the lookup.
+        If UserDEP = "normal" Then
+            LueDepartCode.Text = Department.ToString()
+            LueDepartCode.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub BtnPreview2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview2.Click
+        Dim _paramFields As CrystalDecisions.Shared.ParameterFields = New CrystalDecisions.Shared.ParameterFields()
+
+        Dim objSettingParams(1) As CrystalDecisions.Shared.ParameterField
+
+        Dim objSettingValue(1) As CrystalDecisions.Shared.ParameterDiscreteValue
+
+        Dim objSettingReport As New Report_AssetGroup()
+
+        objSettingParams(0) = New CrystalDecisions.Shared.ParameterField
+        objSettingParams(0).ParameterFieldName = "AssetType"
+        objSettingValue(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        ' Reads tbxAssetType3, the box inside Panel1 beside this button, and sends "0" when it is
+        ' empty.
+        objSettingValue(0).Value = IIf(tbxAssetType3.Text = "", "0", tbxAssetType3.Text)
+        objSettingParams(0).CurrentValues.Add(objSettingValue(0))
+        _paramFields.Add(objSettingParams(0))
+
+        CrystalReportViewer1.ParameterFieldInfo = _paramFields
+        CrystalReportViewer1.ReportSource = objSettingReport
+
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.ServerName = CFDataSource
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.DatabaseName = CFDatabase
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.UserID = CFUser
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = "YOUR_PASSWORD"
+        CrystalReportViewer1.Refresh()
+    End Sub
+End Class
