@@ -84,9 +84,9 @@ Partial Public Class Form1
             sqlconn.Close()
         End Try
         ' Runs after the connection is closed whether or not the save succeeded. A result of
-        ' -999999 means no match, and the focus is left where the reload put it.
+        ' GridControl.InvalidRowHandle means no match, and the focus is left where the reload put it.
         Findrow = FindGridRow(GridControl1, GridView1, "ASSET_CODE", Finding)
-        If Findrow <> -999999 Then
+        If Findrow <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
             GridView1.FocusedRowHandle = Findrow
         End If
     End Sub

@@ -11,11 +11,10 @@ Partial Public Class Form1
 
     Private Sub TbxAssetCode_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbxAssetCode.Leave
 
-        If CbxOption1.Checked = True Then
-
-            ' The database lookup only runs for a code exactly 18 characters long. Any other
-            ' length skips it and goes straight to the grid search below.
-            If Me.TbxAssetCode.Text = "" Or Not (Me.TbxAssetCode.Text.Length = 18) Then Exit Sub
+        ' The database lookup only runs for a code of the mask's full length, 20 characters or 21
+        ' for a transferred code. Any other length skips it and goes straight to the grid search
+        ' below.
+        If CbxOption1.Checked = True And Me.TbxAssetCode.Text.Length = IIf(CbxTransfered.Checked, 21, 20) Then
 
             Try
                 ' sqlconn is a shared field, and opening it while it is already open throws. Every
@@ -106,11 +105,11 @@ Partial Public Class Form1
 
         Dim r As Integer
 
-        ' -999999 means no row matched. The values below come from the grid's focused row, not
-        ' from r.
+        ' GridControl.InvalidRowHandle means no row matched. The values below come from the grid's
+        ' focused row, not from r.
         r = FindGridRow(Me.GridControl1, Me.GridView1, "ASSET_CODE", TbxAssetCode.Text)
 
-        If r <> -999999 Then
+        If r <> GridControl.InvalidRowHandle Then
 
             Me.TbxACCode.Text = Me.GridView1.GetFocusedRowCellValue("AC_CODE").ToString
             Me.TbxAssetCode.Text = Me.GridView1.GetFocusedRowCellValue("ASSET_CODE").ToString

@@ -58,7 +58,7 @@ Partial Public Class Form1
                     myCommand.Parameters.Add("@TRANS_FLAG", "")
                     ' Only "*" is passed through; any other value becomes NULL.
                     myCommand.Parameters.Add("@REPORT_DP_FLAG", IIf(myRow("REPORT_DP_FLAG").ToString = "*", "*", DBNull.Value))
-                    myCommand.Parameters.Add("@REMARK", IIf(myRow("LOCATION").ToString = "", DBNull.Value, myRow("LOCATION").ToString))
+                    myCommand.Parameters.Add("@LOCATION", IIf(myRow("LOCATION").ToString = "", DBNull.Value, myRow("LOCATION").ToString))
 
                     myCommand.Parameters.Add("@USER_ID", LoginUser)
                     myCommand.ExecuteNonQuery()
@@ -81,8 +81,8 @@ Partial Public Class Form1
             ShowTable()
             If ShareCode <> "" Then
                 Dim gRowIndex As Integer = FindGridRow(GridControl1, GridView1, "ASSET_CODE", ShareCode)
-                ' -999999 is the not-found result; focus then stays where ShowTable left it.
-                If gRowIndex <> -999999 Then
+                ' GridControl.InvalidRowHandle is the not-found result; focus then stays where ShowTable left it.
+                If gRowIndex <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
                     GridView1.FocusedRowHandle = gRowIndex
                 End If
             End If
