@@ -4,12 +4,10 @@ Imports System.IO
 Public Class Form1Tests
     Inherits ProgramTest
 
-    Private Const OfficeTab As Integer = 4
-
     ''' <summary>Logs in as User and lists the office-equipment tab (type 5) for group and department.</summary>
     Private Function Listed(ByVal User As String, ByVal Group As String, ByVal Dept As String) As Form1
         Dim F As Form1 = OpenMain(User)
-        F.XtraTabControl1.SelectedTabPageIndex = OfficeTab
+        F.XtraTabControl1.SelectedTabPage = F.XtraTabPage5
         F.LueAssetGroup.Text = Group
         F.LueDepartCode.Text = Dept
         Run(F, "ShowTable")
@@ -26,7 +24,7 @@ Public Class Form1Tests
         Directory.CreateDirectory(Folder)
         Dim Ini As String = File.ReadAllText(StandInServer.IniPath.Substring(2)).Replace("[DATABASE_01]", "[DATABASE_02]")
         File.WriteAllText(Path.Combine(Folder, "CFG_MULTISERVER.INI"), Ini.Replace("DATABASE_COUNT=1", "DATABASE_COUNT=2") & _
-            vbLf & "[DATABASE_01]" & vbLf & "DESCRIPTION=First" & vbLf & "IPFORMAT=127" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf)
+            vbLf & "[DATABASE_01]" & vbLf & "DESCRIPTION=First" & vbLf & "IPFORMAT=" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf)
         Dim Home As String = Directory.GetCurrentDirectory
         Directory.SetCurrentDirectory(Folder)
         Try
@@ -100,7 +98,7 @@ Public Class Form1Tests
         Run(F, "ShowTable")
         Assert.Equal(New String() {"6401-H01-PRN001-WA001"}, Codes(F))
 
-        F.XtraTabControl1.SelectedTabPageIndex = 6
+        F.XtraTabControl1.SelectedTabPage = F.XtraTabPage7
         Assert.Equal(0, F.DataTable1.Rows.Count)
         Assert.Equal("", F.LueAssetGroup.Text)
         Dim Groups As DataTable = F.LueAssetGroup.Properties.DataSource
@@ -145,6 +143,7 @@ Public Class Form1Tests
         Run(F, "TbxAssetCode_Leave")
         Assert.Equal("", F.TbxModel.Text)
 
+        F.TbxACCode.Focus()
         Using Modals As New ModalAnswers
             F.TbxACCode.Text = "15100"
             Run(F, "TbxACCode_Leave")
@@ -158,6 +157,7 @@ Public Class Form1Tests
     Public Sub EnterInTheRemarkAddsAnAssetAndRefusesBadInput()
         Dim F As Form1 = Listed("acc", "PRN001", "")
         Dim Enter As New KeyEventArgs(Keys.Enter)
+        F.TbxRemark.Focus()
         F.CbxOption3.Checked = True
         F.TbxAssetCode.Text = "6404-N01-PRN001-0001"
         F.TbxDesc.Text = "เครื่องพิมพ์ใหม่"

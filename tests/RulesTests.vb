@@ -27,8 +27,8 @@ Public Class RulesTests
     Public Sub ConfigLoaderSetsTheServerOfTheOneSectionThatMatchesThisMachine()
         Dim Ini As String = Path.GetTempFileName()
         File.WriteAllText(Ini, "[GENERAL]" & vbLf & "DATABASE_COUNT=2" & vbLf & _
-            "[DATABASE_01]" & vbLf & "IPFORMAT=10.9.9" & vbLf & "DESCRIPTION=Other" & vbLf & _
-            "[DATABASE_02]" & vbLf & "IPFORMAT=127.0" & vbLf & "DESCRIPTION=Here" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf)
+            "[DATABASE_01]" & vbLf & "IPFORMAT=999." & vbLf & "DESCRIPTION=Other" & vbLf & _
+            "[DATABASE_02]" & vbLf & "IPFORMAT=" & vbLf & "DESCRIPTION=Here" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf)
         Dim Found As ArrayList = ConfigLoader(Ini)
         Assert.Equal(New Object() {2}, Found.ToArray)
         Assert.Equal("Here", CFDescription)
