@@ -81,7 +81,7 @@ Partial Public Class Form1
             ShowTable()
             If ShareCode <> "" Then
                 Dim gRowIndex As Integer = FindGridRow(GridControl1, GridView1, "ASSET_CODE", ShareCode)
-                ' GridControl.InvalidRowHandle is the not-found result; focus then stays where ShowTable left it.
+                ' GridControl.InvalidRowHandle is the not-found result; FindGridRow then leaves no row focused.
                 If gRowIndex <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
                     GridView1.FocusedRowHandle = gRowIndex
                 End If

@@ -21,7 +21,7 @@ log=$data/sqlserver.log
 dotnet "$server" --port "$port" --db "$db" "${init[@]}" > "$log" 2>&1 &
 pid=$!
 trap 'kill $pid 2>/dev/null' EXIT
-until grep -q listening "$log"; do
+until grep -qs listening "$log"; do
     if ! kill -0 $pid 2>/dev/null; then
         cat "$log"
         [ -n "$new" ] && rm -f "$db"

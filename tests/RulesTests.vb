@@ -34,6 +34,8 @@ Public Class RulesTests
         Assert.Equal("Here", CFDescription)
         Assert.Equal("127.0.0.1,1", CFDataSource)
         Assert.Equal("CS_ACCOUNT", CFDatabase)
+        File.AppendAllText(Ini, "[general]" & vbLf & "AUTO_SELECT_SERVER=false" & vbLf)
+        Assert.Empty(ConfigLoader(Ini))
         File.Delete(Ini)
     End Sub
 

@@ -6,17 +6,11 @@ Imports DevExpress.XtraReports.UI.BarCode
 
 Namespace DevExpress.XtraPrinting
 
-    ''' <summary>Row by row: the value Mod 3 is the horizontal place, the value \ 3 the vertical one.</summary>
+    ''' <summary>The value Mod 3 is the horizontal place (near, centre, far), the value \ 3 the vertical one.</summary>
     Public Enum TextAlignment
-        TopLeft
-        TopCenter
-        TopRight
-        MiddleLeft
-        MiddleCenter
-        MiddleRight
-        BottomLeft
-        BottomCenter
-        BottomRight
+        TopLeft = 0
+        TopCenter = 1
+        MiddleCenter = 4
     End Enum
 
 End Namespace
@@ -39,14 +33,12 @@ Namespace DevExpress.XtraReports.UI
     Public Enum MultiColumnMode
         None
         UseColumnCount
-        UseColumnWidth
     End Enum
 
-    ''' <summary>Detail bands side by side: ColumnCount columns sharing the page width, or as many of ColumnWidth as fit.</summary>
+    ''' <summary>With UseColumnCount, ColumnCount Detail bands share the page width side by side.</summary>
     Public Class MultiColumn
         Public Property Mode As MultiColumnMode
         Public Property ColumnCount As Integer = 1
-        Public Property ColumnWidth As Single
     End Class
 
     ''' <summary>Binds a control's Text to a column of the report's rows.</summary>
@@ -217,15 +209,8 @@ Namespace DevExpress.XtraReports.UI
             Dim usableHeight As Single = size.Height - Margins.Top - Margins.Bottom
             Dim detail As DetailBand = Bands.OfType(Of DetailBand)().FirstOrDefault()
             If detail Is Nothing Then detail = New DetailBand()
-            Dim columns As Integer = 1
-            Dim columnWidth As Single = usableWidth
-            If detail.MultiColumn.Mode = MultiColumnMode.UseColumnCount Then
-                columns = Math.Max(1, detail.MultiColumn.ColumnCount)
-                columnWidth = usableWidth / columns
-            ElseIf detail.MultiColumn.Mode = MultiColumnMode.UseColumnWidth AndAlso detail.MultiColumn.ColumnWidth > 0 Then
-                columnWidth = detail.MultiColumn.ColumnWidth
-                columns = Math.Max(1, CInt(Math.Floor(usableWidth / columnWidth)))
-            End If
+            Dim columns As Integer = If(detail.MultiColumn.Mode = MultiColumnMode.UseColumnCount, Math.Max(1, detail.MultiColumn.ColumnCount), 1)
+            Dim columnWidth As Single = usableWidth / columns
 
             Dim table As DataTable = TryCast(DataSource, DataTable)
             Dim ds As DataSet = TryCast(DataSource, DataSet)

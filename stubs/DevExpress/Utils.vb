@@ -4,21 +4,17 @@ Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [True]
         [False]
-        [Default]
     End Enum
 
     Public Enum HorzAlignment
         [Default]
         Near
         Center
-        Far
     End Enum
 
     Public Enum FormatType
         None
         Numeric
-        DateTime
-        Custom
     End Enum
 
     Public Class FormatInfo
@@ -72,7 +68,6 @@ Namespace DevExpress.Data
 
     Public Enum SummaryItemType
         Sum
-        Count
     End Enum
 
 End Namespace
@@ -80,7 +75,6 @@ End Namespace
 Namespace DevExpress.LookAndFeel
 
     Public Enum LookAndFeelStyle
-        Flat
         Office2003
     End Enum
 
