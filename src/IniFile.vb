@@ -17,8 +17,9 @@ Public Class IniFile
             If Line.StartsWith("[") And Line.EndsWith("]") Then
                 Section = Line.Substring(1, Line.Length - 2).Trim
             ElseIf Line.Contains("=") Then
-                Dim Key As String = Section & "|" & Line.Substring(0, Line.IndexOf("=")).Trim
-                If Not Values.ContainsKey(Key) Then Values(Key) = Line.Substring(Line.IndexOf("=") + 1).Trim
+                Dim At As Integer = Line.IndexOf("=")
+                Dim Key As String = Section & "|" & Line.Substring(0, At).Trim
+                If Not Values.ContainsKey(Key) Then Values(Key) = Line.Substring(At + 1).Trim
             End If
         Next
     End Sub

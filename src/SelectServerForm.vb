@@ -45,9 +45,10 @@ Public Class SelectServerForm
 #End Region
 
     Private Servers As New ArrayList
+    Private Objini As IniFile
 
     Private Sub SelectServerForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Objini As New IniFile(inipath)
+        Objini = New IniFile(inipath)
         Servers.Clear()
         LstServer.Items.Clear()
         If FiltedServerList.Count > 0 Then
@@ -65,7 +66,6 @@ Public Class SelectServerForm
 
     Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click, LstServer.DoubleClick
         If LstServer.SelectedIndex < 0 Then Exit Sub
-        Dim Objini As New IniFile(inipath)
         Dim Section As String = "DATABASE_" & CInt(Servers(LstServer.SelectedIndex)).ToString("00")
         CFDescription = Objini.GetString(Section, "DESCRIPTION", "")
         CFDataSource = Objini.GetString(Section, "DATASOURCE", "DBSERVER01")
