@@ -85,7 +85,7 @@ Public Class AssetGroupManager
                 ' IsExit opens and closes sqlconn itself, so every check runs before the
                 ' connection is opened below, because opening a connection that is already open
                 ' throws.
-                If IsExit(r("asset_group"), AssetType) Then
+                If IsExit(r("asset_group").ToString, AssetType) Then
                     MsgBox("หมายเลขหมวดทรัพย์สิน [" & r("asset_group") & _
                     "] นี้มีอยู่ในประเภททรัพย์สินอื่นแล้ว ไม่อนุญาติให้กรอกซ้ำ")
                     Return

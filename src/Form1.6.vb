@@ -84,7 +84,7 @@ Partial Public Class Form1
             sqlconn.Close()
         End Try
         ' Runs after the connection is closed whether or not the save succeeded. A result of
-        ' GridControl.InvalidRowHandle means no match, and FindGridRow then leaves no row focused.
+        ' GridControl.InvalidRowHandle means no match, and the focus is left where the reload put it.
         Findrow = FindGridRow(GridControl1, GridView1, "ASSET_CODE", Finding)
         If Findrow <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
             GridView1.FocusedRowHandle = Findrow

@@ -49,8 +49,7 @@ Partial Public Class Form1
                     ' IIf evaluates both arms, so ThaiDate2DBDate runs even when the cell is
                     ' blank.
                     myCommand.Parameters.Add("@BUY_DATE", IIf(myRow("BUY_DATE").ToString = "", DBNull.Value, ThaiDate2DBDate(myRow("BUY_DATE").ToString)))
-                    ' Every row gets the same first-use date from the form.
-                    myCommand.Parameters.Add("@BEGIN_DATE", IIf(TbxFirstUsedate.Text = "", DBNull.Value, ThaiDate2DBDate(TbxFirstUsedate.Text)))
+                    myCommand.Parameters.Add("@BEGIN_DATE", IIf(myRow("BEGIN_DATE").ToString = "", DBNull.Value, ThaiDate2DBDate(myRow("BEGIN_DATE").ToString)))
                     myCommand.Parameters.Add("@LIFE", IIf(myRow("LIFE").ToString = "", DBNull.Value, myRow("LIFE").ToString))
                     myCommand.Parameters.Add("@EXPIRE_DATE", IIf(myRow("EXPIRE_DATE").ToString = "", DBNull.Value, ThaiDate2DBDate(myRow("EXPIRE_DATE").ToString)))
                     myCommand.Parameters.Add("@END_DATE", IIf(myRow("END_DATE").ToString = "", DBNull.Value, ThaiDate2DBDate(myRow("END_DATE").ToString)))
@@ -81,7 +80,7 @@ Partial Public Class Form1
             ShowTable()
             If ShareCode <> "" Then
                 Dim gRowIndex As Integer = FindGridRow(GridControl1, GridView1, "ASSET_CODE", ShareCode)
-                ' GridControl.InvalidRowHandle is the not-found result; FindGridRow then leaves no row focused.
+                ' GridControl.InvalidRowHandle is the not-found result; focus then stays where ShowTable left it.
                 If gRowIndex <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
                     GridView1.FocusedRowHandle = gRowIndex
                 End If

@@ -187,12 +187,20 @@ Public Class Form1Tests
     <Fact>
     Public Sub EditSavesTheAssetAndKeepsOtherDepartmentsOut()
         Dim F As Form1 = Listed("acc", "PRN001", "")
+        F.TbxAssetCode.Focus()
         F.TbxAssetCode.Text = "6401-H01-PRN001-0001"
         Run(F, "TbxAssetCode_Leave")
         F.TbxModel.Text = "LP-1X"
         F.BtnEdit.PerformClick()
         Assert.Equal("LP-1X", Sql("SELECT MODEL FROM SOLDEVO_ITEM WHERE ASSET_CODE = '6401-H01-PRN001-0001'"))
         Assert.Equal("6401-H01-PRN001-0001", F.GridView1.GetFocusedRowCellValue("ASSET_CODE"))
+        ' A code that is not listed leaves the focused row as it was, and a click into the grid reads it.
+        Using Modals As New ModalAnswers
+            F.TbxAssetCode.Text = "6401-H01-PRN001-0099"
+            F.GridControl1.Focus()
+            Assert.Empty(Modals.Windows)
+        End Using
+        Assert.Equal("6401-H01-PRN001-0001", F.TbxAssetCode.Text)
 
         For Each User As String In New String() {"usr", "pur"}
             Dim Other As Form1 = Listed(User, "PRN001", "")
@@ -227,6 +235,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveAllCommitsEveryListedRowInOneTransaction()
+        Sql("UPDATE SOLDEVO_ITEM SET BEGIN_DATE = @p0 WHERE ASSET_CODE = @p1", "2021-02-01", "6401-H01-PRN001-0001")
         Dim F As Form1 = Listed("acc", "PRN001", "H01")
         For Each R As DataRow In F.DataTable1.Rows
             R("REPORT_DP_FLAG") = "*"
@@ -238,7 +247,8 @@ Public Class Form1Tests
         End Using
         Assert.Equal("STORE 0002", Sql("SELECT LOCATION FROM SOLDEVO_ITEM WHERE ASSET_CODE = '6401-H01-PRN001-0002'"))
         Assert.Equal(2, Sql("SELECT COUNT(*) FROM SOLDEVO_ITEM WHERE REPORT_DP_FLAG = '*' AND ASSET_GROUP = 'PRN001'"))
-        Assert.Equal("2021-01-15", Sql("SELECT BUY_DATE FROM SOLDEVO_ITEM WHERE ASSET_CODE = '6401-H01-PRN001-0001'"))
+        Assert.Equal("2021-01-15|2021-02-01", Sql("SELECT BUY_DATE || '|' || BEGIN_DATE FROM SOLDEVO_ITEM WHERE ASSET_CODE = '6401-H01-PRN001-0001'"))
+        Assert.Equal(DBNull.Value, Sql("SELECT BEGIN_DATE FROM SOLDEVO_ITEM WHERE ASSET_CODE = '6401-H01-PRN001-0002'"))
     End Sub
 
     <Fact>

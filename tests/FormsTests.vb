@@ -24,12 +24,25 @@ Public Class FormsTests
             F.DataTable1.Rows.Add("CAR001", "ซ้ำกับประเภท 7")
             Run(F, "BtnSave_Click")
             F.DataTable1.Rows(F.DataTable1.Rows.Count - 1).Delete()
-            F.DataTable1.Rows.Add("SCN001", "สแกนเนอร์")
-            F.DataTable1.Select("ASSET_GROUP = 'PRN001'")(0)("ASSET_GROUP_DESC") = "เครื่องพิมพ์ทุกชนิด"
+            ' A description typed into the grid, still in edit when เพิ่ม appends a row.
+            Dim Grid As DataGridView = F.GridControl1.Controls.OfType(Of DataGridView).Single
+            Grid.CurrentCell = Grid(1, F.GridView1.LocateByValue(0, F.GridView1.Columns("ASSET_GROUP"), "PRN001"))
+            Dim Errors As New List(Of Exception)
+            AddHandler Grid.DataError, Sub(G As Object, E As DataGridViewDataErrorEventArgs) Errors.Add(E.Exception)
+            Grid.BeginEdit(True)
+            Grid.EditingControl.Text = "เครื่องพิมพ์ทุกชนิด"
+            F.GridControl1.Controls.OfType(Of ToolStrip).Single.Items.Cast(Of ToolStripItem).First(Function(B) B.Text = "เพิ่ม").PerformClick()
+            Assert.Empty(Errors)
+            Dim Added As DataRow = F.DataTable1.Rows(F.DataTable1.Rows.Count - 1)
+            Added("ASSET_GROUP_DESC") = "สแกนเนอร์"
+            Run(F, "BtnSave_Click")
+            Assert.Equal("เครื่องพิมพ์", Sql("SELECT ASSET_GROUP_DESC FROM SOLDEVO_GROUP WHERE ASSET_GROUP = 'PRN001'"))
+            Added("ASSET_GROUP") = "SCN001"
             F.DataTable1.Select("ASSET_GROUP = 'CMP001'")(0).Delete()
             Run(F, "BtnSave_Click")
             Assert.Equal(New String() {"กรุณาเลือกประเภททรัพย์สินก่อน", _
                 "หมายเลขหมวดทรัพย์สิน [CAR001] นี้มีอยู่ในประเภททรัพย์สินอื่นแล้ว ไม่อนุญาติให้กรอกซ้ำ", _
+                "หมายเลขหมวดทรัพย์สิน [] นี้มีอยู่ในประเภททรัพย์สินอื่นแล้ว ไม่อนุญาติให้กรอกซ้ำ", _
                 "บันทึกข้อมูลเรียบร้อยแล้ว"}, Modals.Texts.ToArray)
         End Using
         Assert.Equal("เครื่องพิมพ์ทุกชนิด|5|mgr", Sql("SELECT ASSET_GROUP_DESC || '|' || ASSET_TYPE || '|' || USER_ID FROM SOLDEVO_GROUP WHERE ASSET_GROUP = 'PRN001'"))

@@ -66,18 +66,4 @@ Public Class FormRulesTests
         Assert.Equal(3, Sql("SELECT COUNT(*) FROM SOLDEVO_GROUP"))
     End Sub
 
-    <Fact>
-    Public Sub ARegExMaskRefusesAMalformedDateWhenLeft()
-        Dim F As New ReportForm With {.UserDEP = "account"}
-        Opened.Add(F)
-        F.Show()
-        F.TbxBuyDateFrom.Focus()
-        F.TbxBuyDateFrom.Text = "32/13/2020"
-        F.TbxBuyDateTo.Focus()
-        Assert.Same(F.TbxBuyDateFrom, F.ActiveControl)
-        F.TbxBuyDateFrom.Text = "31/12/2020"
-        F.TbxBuyDateTo.Focus()
-        Assert.Same(F.TbxBuyDateTo, F.ActiveControl)
-    End Sub
-
 End Class

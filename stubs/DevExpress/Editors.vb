@@ -285,7 +285,13 @@ Namespace DevExpress.XtraEditors
             Properties.Appearance.ApplyTo(Me)
         End Sub
 
-        Protected Overrides Sub OnDropDown(ByVal e As EventArgs)
+        ''' <summary>The list is filled before a click or Alt+Down opens it: Windows Forms opens no list that has no items.</summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            FillList()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Private Sub FillList()
             Dim typed As String = Text
             BeginUpdate()
             Items.Clear()
@@ -298,7 +304,6 @@ Namespace DevExpress.XtraEditors
             DropDownWidth = Math.Max(Width, 120 * Properties.Columns.Count)
             EndUpdate()
             Text = typed
-            MyBase.OnDropDown(e)
         End Sub
 
         Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
@@ -319,6 +324,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.Down AndAlso e.Alt Then FillList()
             MyBase.OnKeyDown(e)
             MoveOnEnter(Me, e, EnterMoveNextControl)
         End Sub

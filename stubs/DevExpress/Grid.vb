@@ -126,9 +126,11 @@ Namespace DevExpress.XtraGrid
             End Set
         End Property
 
+        ''' <summary>True while the grid holds the keyboard focus or is its form's active control.</summary>
         Public ReadOnly Property IsFocused As Boolean
             Get
-                Return ContainsFocus
+                Dim f As Form = FindForm()
+                Return ContainsFocus OrElse (f IsNot Nothing AndAlso (f.ActiveControl Is Me OrElse Contains(f.ActiveControl)))
             End Get
         End Property
 
@@ -188,8 +190,8 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>Brings the drawn rows and the current row in line with the view.</summary>
         Friend Sub RefreshRows()
-            If view Is Nothing OrElse grid.ColumnCount = 0 Then Return
-            Dim was As Boolean = syncing
+            ' Setting the current cell ends an edit, which changes the row and calls here again.
+            If view Is Nothing OrElse grid.ColumnCount = 0 OrElse syncing Then Return
             syncing = True
             Try
                 Dim n As Integer = view.RowCount
@@ -199,7 +201,7 @@ Namespace DevExpress.XtraGrid
                 If h <> If(grid.CurrentCell Is Nothing, -1, grid.CurrentCell.RowIndex) Then grid.CurrentCell = If(h < 0, Nothing, grid(0, h))
                 grid.Invalidate()
             Finally
-                syncing = was
+                syncing = False
             End Try
         End Sub
 
@@ -391,14 +393,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        ''' <summary>Setting a handle that is no row leaves no row focused.</summary>
+        ''' <summary>Setting a handle that is no row has no effect: a row stays focused while the view has rows.</summary>
         Public Property FocusedRowHandle As Integer
             Get
                 Rows()
                 Return focused
             End Get
             Set(ByVal value As Integer)
-                SetFocused(If(value >= 0 AndAlso value < RowCount, value, GridControl.InvalidRowHandle))
+                If value < 0 OrElse value >= RowCount Then Return
+                SetFocused(value)
                 If GridControl IsNot Nothing Then GridControl.RefreshRows()
             End Set
         End Property
