@@ -178,7 +178,7 @@ Partial Class AssetGroupManager
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;user id=sa;password=<password>;data source" & _
+        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;data source" & _
             "=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
         '
         'DataSet1
@@ -223,7 +223,7 @@ Partial Class AssetGroupManager
         '
         'SqlConnection1
         '
-        Me.SqlConnection1.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;user id=sa;data source=dbserver.example;persist" & _
+        Me.SqlConnection1.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;data source=dbserver.example;persist" & _
             " security info=False;initial catalog=CS_ACCOUNT_BRANCH"
         '
         'SqlInsertCommand1
@@ -241,8 +241,8 @@ Partial Class AssetGroupManager
         '
         'SqlSelectCommand1
         '
-        Me.SqlSelectCommand1.CommandText = "SELECT ASSET_GROUP, ASSET_GROUP_DESC, ASSET_TYPE, USER_ID, UPDATE_DATE FROM CS_AS" & _
-            "SET_GROUP"
+        Me.SqlSelectCommand1.CommandText = "SELECT ASSET_GROUP, ASSET_GROUP_DESC, ASSET_TYPE, USER_ID, UPDATE_DATE FROM SOLDEVO_GR" & _
+            "OUP"
         Me.SqlSelectCommand1.Connection = Me.SqlConnection1
         '
         'SqlUpdateCommand1

@@ -1011,7 +1011,7 @@ Partial Public Class Form1
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=workstation.example;packet size=4096;user id=sa;password=YOUR_PASSWORD;data source" & _
+        Me.sqlconn.ConnectionString = "workstation id=workstation.example;packet size=4096;data source" & _
             "=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
         '
         'DataSet1

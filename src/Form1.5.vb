@@ -233,7 +233,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The input is read by fixed position: day at 0, month at 3, year at 6. The separators are not
-    ''' checked. Input shorter than ten characters makes Substring throw, and "" is returned.
+    ''' checked. Input shorter than ten characters makes Substring throw, and the error goes to the
+    ''' caller, so no date is saved in its place.
     ''' </summary>
     Private Function ThaiDate2DBDate(ByVal ThDate As String) As String
 
@@ -247,7 +248,7 @@ Partial Public Class Form1
             Year = ThDate.Substring(6, 4)
             Return "" & Year & "-" & Month & "-" & Day & ""
         Catch ex As Exception
-            Return ""
+            Throw
         End Try
 
     End Function
@@ -262,7 +263,7 @@ Partial Public Class Form1
             Day = DBDate.Substring(8, 2)
             Month = DBDate.Substring(5, 2)
             Year = DBDate.Substring(0, 4)
-            Return "" & Year & "-" & Month & "-" & Day & ""
+            Return "" & Day & "/" & Month & "/" & Year & ""
         Catch ex As Exception
             Return ""
         End Try
@@ -465,8 +466,8 @@ Partial Public Class Form1
                 Else
 
                     ' Characters 10 to 15 of the asset code must equal the chosen group, because
-                    ' ShowTable joins on that segment.
-                    If TbxAssetCode.Text.Substring(9, 6) <> LueAssetGroup.Text Then
+                    ' ShowTable joins on that segment. A shorter code is refused the same way.
+                    If TbxAssetCode.Text.Length < 15 OrElse TbxAssetCode.Text.Substring(9, 6) <> LueAssetGroup.Text Then
                         MsgBox("กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง")
                         TbxAssetCode.Focus()
                         TbxAssetCode.Select(9, 6)
@@ -500,9 +501,9 @@ Partial Public Class Form1
 
                     End If
 
-                    ' Selects the 4-digit segment at index 16 so the next number can be typed
-                    ' over. The same range is used for the transferred layout too.
-                    TbxAssetCode.Select(16, 4)
+                    ' Selects the running number (3 digits at index 18 when transferred, else 4
+                    ' digits at index 16) so the next number can be typed over.
+                    TbxAssetCode.Select(IIf(CbxTransfered.Checked, 18, 16), IIf(CbxTransfered.Checked, 3, 4))
 
                 End If
 

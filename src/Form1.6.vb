@@ -22,10 +22,9 @@ Partial Public Class Form1
             Exit Sub
         End If
         ' Characters 10 to 15 of the asset code (index 9, length 6) must equal the chosen group
-        ' text, so codes shorter than 15 characters make Substring throw here, before the Try
-        ' block. On a mismatch, that six-character span is selected so the user sees what to
-        ' correct.
-        If TbxAssetCode.Text.Substring(9, 6) <> LueAssetGroup.Text Then
+        ' text, and codes shorter than 15 characters are refused the same way. On a mismatch, that
+        ' six-character span is selected so the user sees what to correct.
+        If TbxAssetCode.Text.Length < 15 OrElse TbxAssetCode.Text.Substring(9, 6) <> LueAssetGroup.Text Then
             MsgBox("กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง")
             TbxAssetCode.Focus()
             TbxAssetCode.Select(9, 6)

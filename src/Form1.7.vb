@@ -195,15 +195,20 @@ Partial Public Class Form1
 
         If Not (Me.TbxBuyDate.Text = "") And Not (Me.TbxLife.Text = "") Then
 
-            ' The buy date goes through ThaiDate2DBDate and is then parsed with en-US rules.
-            Dim daytime As DateTime = DateTime.Parse(ThaiDate2DBDate(Me.TbxBuyDate.Text), New CultureInfo("en-US"))
+            Try
+                ' The buy date goes through ThaiDate2DBDate and is then parsed with en-US rules. A
+                ' date that does not exist, such as 31/02/2020, shows the error and changes nothing.
+                Dim daytime As DateTime = DateTime.Parse(ThaiDate2DBDate(Me.TbxBuyDate.Text), New CultureInfo("en-US"))
 
-            ' The expiry date is the buy date plus LIFE whole years. For example, 15/03/2020 with
-            ' a life of 5 gives 15/03/2025. Val returns 0 for non-numeric text, so the expiry then
-            ' equals the buy date. CInt rounds, so a life of 5.5 becomes 6. AddYears moves 29 Feb
-            ' to 28 Feb in a non-leap year. The en-US culture keeps the output year Gregorian
-            ' whatever the thread culture is.
-            Me.TbxExpireDate.Text = daytime.AddYears(CInt(Val(Me.TbxLife.Text))).ToString("dd/MM/yyyy", New CultureInfo("en-US"))
+                ' The expiry date is the buy date plus LIFE whole years. For example, 15/03/2020 with
+                ' a life of 5 gives 15/03/2025. Val returns 0 for non-numeric text, so the expiry then
+                ' equals the buy date. CInt rounds, so a life of 5.5 becomes 6. AddYears moves 29 Feb
+                ' to 28 Feb in a non-leap year. The en-US culture keeps the output year Gregorian
+                ' whatever the thread culture is.
+                Me.TbxExpireDate.Text = daytime.AddYears(CInt(Val(Me.TbxLife.Text))).ToString("dd/MM/yyyy", New CultureInfo("en-US"))
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
 
         End If
 
@@ -302,6 +307,12 @@ Partial Public Class Form1
                 Me.TbxEndDate.Text = DataTable1.Rows(0).Item("END_DATE").ToString
                 Me.TbxRemark.Text = DataTable1.Rows(0).Item("REMARK").ToString
                 Me.tbxLocation.Text = DataTable1.Rows(0).Item("LOCATION").ToString
+
+                If DataTable1.Rows(0).Item("REPORT_DP_FLAG").ToString = "*" Then
+                    Me.CbxIsReportDisplay.Checked = True
+                Else
+                    Me.CbxIsReportDisplay.Checked = False
+                End If
 
                 ' With CbxOption4 checked, the code is replaced by the next run number.
                 If CbxOption4.Checked = True And Not (Me.TbxAssetCode.Text = "") Then
@@ -405,14 +416,14 @@ Partial Public Class Form1
                         RunNumber = Val(Me.TbxAssetCode.Text.Substring(18, 3)) + 1
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text.Remove(18, 3)
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text & RunNumber.ToString("000")
-                        ' Selects characters 16 to 19 of the suggested code.
-                        TbxAssetCode.Select(16, 4)
+                        ' Selects characters 19 to 21 of the suggested code, the run number.
+                        TbxAssetCode.Select(18, 3)
                     Else
                         RunNumber = Val(Me.TbxAssetCode.Text.Substring(16, 4)) + 1
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text.Remove(16, 4)
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text & RunNumber.ToString("0000")
-                        ' Selects characters 17 to 20 of the suggested code.
-                        TbxAssetCode.Select(17, 4)
+                        ' Selects characters 17 to 20 of the suggested code, the run number.
+                        TbxAssetCode.Select(16, 4)
                     End If
 
                 End If
@@ -534,12 +545,12 @@ Partial Public Class Form1
                         RunNumber = Val(Me.TbxAssetCode.Text.Substring(18, 3)) + 1
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text.Remove(18, 3)
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text & RunNumber.ToString("000")
-                        TbxAssetCode.Select(16, 4)
+                        TbxAssetCode.Select(18, 3)
                     Else
                         RunNumber = Val(Me.TbxAssetCode.Text.Substring(16, 4)) + 1
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text.Remove(16, 4)
                         Me.TbxAssetCode.Text = Me.TbxAssetCode.Text & RunNumber.ToString("0000")
-                        TbxAssetCode.Select(17, 4)
+                        TbxAssetCode.Select(16, 4)
                     End If
 
 

@@ -162,7 +162,7 @@ Partial Class PrintForm
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=workstation.example;packet size=4096;user id=<user>;password=<password>;data source=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
+        Me.sqlconn.ConnectionString = "workstation id=workstation.example;packet size=4096;data source=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
         '
         'Label22
         '

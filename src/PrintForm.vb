@@ -107,6 +107,8 @@ Partial Public Class PrintForm
             Dim report As ReportDocument
             report = New BarCodeSticker
             report.SetDataSource(dataset)
+            ' The report shown before is closed, so each preview releases the one it replaces.
+            If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
             CrystalReportViewer1.ReportSource = report
 
         Catch ex As Exception

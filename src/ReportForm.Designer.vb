@@ -296,7 +296,7 @@ Partial Class ReportForm
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=client.example;packet size=4096;user id=sa;password=YOUR_PASSWORD;data source" & _
+        Me.sqlconn.ConnectionString = "workstation id=client.example;packet size=4096;data source" & _
             "=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
         '
         'Label4

@@ -183,6 +183,8 @@ Public Class ReportForm
         CrystalReportViewer1.ParameterFieldInfo = _paramFields
         ' The parameter names above must match the ones defined in asset_report, or the viewer
         ' will not bind them.
+        ' The report shown before is closed, so each preview releases the one it replaces.
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
         CrystalReportViewer1.ReportSource = objSettingReport
 
         ' Index 0 is the first logon entry of the report just assigned. The report needs at least
@@ -190,7 +192,7 @@ Public Class ReportForm
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.ServerName = CFDataSource
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.DatabaseName = CFDatabase
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.UserID = CFUser
-        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = "YOUR_PASSWORD"
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = CFPasswd
         CrystalReportViewer1.Refresh()
     End Sub
 
@@ -228,12 +230,14 @@ Public Class ReportForm
         _paramFields.Add(objSettingParams(0))
 
         CrystalReportViewer1.ParameterFieldInfo = _paramFields
+        ' The report shown before is closed, so each preview releases the one it replaces.
+        If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
         CrystalReportViewer1.ReportSource = objSettingReport
 
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.ServerName = CFDataSource
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.DatabaseName = CFDatabase
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.UserID = CFUser
-        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = "YOUR_PASSWORD"
+        CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.Password = CFPasswd
         CrystalReportViewer1.Refresh()
     End Sub
 End Class

@@ -219,8 +219,8 @@ Partial Public Class SearchForm
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;user id=sa;" & _
-        "password=<password>;data source=dbserver.example;persist security info=False;initial catal" & _
+        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;" & _
+        "data source=dbserver.example;persist security info=False;initial catal" & _
         "og=CS_ACCOUNT"
         '
         'GridControl1

@@ -219,7 +219,7 @@ Partial Class TransferForm
         '
         'sqlconn
         '
-        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;user id=sa;password=<password>;data source" & _
+        Me.sqlconn.ConnectionString = "workstation id=WORKSTATION01;packet size=4096;data source" & _
             "=dbserver.example;persist security info=False;initial catalog=CS_ACCOUNT"
         '
         'GridControl1

@@ -61,7 +61,7 @@ Module Configuration
         Dim FoundFlag As Integer = 0
         Dim ipformat As String
         For i = 0 To IpArray.Count - 1
-            ipformat = ComputerIpStr.Substring(0, IpArray(i).ToString.Length)
+            ipformat = Left(ComputerIpStr, IpArray(i).ToString.Length)
             If String.Compare(IpArray(i).ToString, ipformat) = 0 Then
                 ConfigLoader.Add(i + 1)
             End If

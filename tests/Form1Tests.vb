@@ -174,12 +174,22 @@ Public Class Form1Tests
             Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
             F.TbxAssetCode.Text = "6404-N01-CMP001-0001"
             Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
+            F.TbxAssetCode.Text = "6404-N01-PRN"
+            Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
             F.TbxAssetCode.Text = ""
             Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
             F.LueAssetGroup.Text = ""
             Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
-            Assert.Equal(New String() {"กรอกข้อมูลซ้ำ", "กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง", _
+            Assert.Equal(New String() {"กรอกข้อมูลซ้ำ", "กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง", "กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง", _
                 "ยังไม่ได้ระบุ รหัสทรัพย์สินบริษัท ที่ต้องการเพิ่ม", "ยังไม่ได้ระบุ หมวดทรัพย์สิน ที่ต้องการเพิ่ม"}, Modals.Texts.ToArray)
+        End Using
+        ' A buy date cut short is shown as an error, and no row is saved with a date in its place.
+        F.LueAssetGroup.Text = "PRN001"
+        F.TbxAssetCode.Text = "6404-N01-PRN001-0003"
+        F.TbxBuyDate.Text = "1/04/2024"
+        Using Modals As New ModalAnswers
+            Run(F, "TbxRemark_KeyDown", F.TbxRemark, Enter)
+            Assert.Single(Modals.Texts)
         End Using
         Assert.Equal(1, Sql("SELECT COUNT(*) FROM SOLDEVO_ITEM WHERE ASSET_CODE LIKE '6404-%'"))
     End Sub
@@ -201,6 +211,11 @@ Public Class Form1Tests
             Assert.Empty(Modals.Windows)
         End Using
         Assert.Equal("6401-H01-PRN001-0001", F.TbxAssetCode.Text)
+        Using Modals As New ModalAnswers
+            F.TbxAssetCode.Text = "6401-H01"
+            F.BtnEdit.PerformClick()
+            Assert.Equal(New String() {"กรอกหมวดทรัพย์สินในรหัสทรัพย์สินไม่ถูกต้อง"}, Modals.Texts.ToArray)
+        End Using
 
         For Each User As String In New String() {"usr", "pur"}
             Dim Other As Form1 = Listed(User, "PRN001", "")
@@ -257,6 +272,12 @@ Public Class Form1Tests
         F.TbxBuyDate.Text = "29/02/2020"
         F.TbxLife.Text = "5"
         Run(F, "TbxLife_Leave")
+        Assert.Equal("28/02/2025", F.TbxExpireDate.Text)
+        F.TbxBuyDate.Text = "31/02/2020"
+        Using Modals As New ModalAnswers
+            Run(F, "TbxLife_Leave")
+            Assert.Single(Modals.Texts)
+        End Using
         Assert.Equal("28/02/2025", F.TbxExpireDate.Text)
     End Sub
 

@@ -1,4 +1,4 @@
-' Tests of the rules the jobs rest on that need no database.
+' Tests of the rules the jobs rest on: RulesTests need no database, FormRulesTests use the stand-in.
 Imports System.IO
 
 Public Class RulesTests
@@ -26,9 +26,11 @@ Public Class RulesTests
     <Fact>
     Public Sub ConfigLoaderSetsTheServerOfTheOneSectionThatMatchesThisMachine()
         Dim Ini As String = Path.GetTempFileName()
-        File.WriteAllText(Ini, "[GENERAL]" & vbLf & "DATABASE_COUNT=2" & vbLf & _
+        ' DATABASE_03's prefix is longer than any IPv4 address.
+        File.WriteAllText(Ini, "[GENERAL]" & vbLf & "DATABASE_COUNT=3" & vbLf & _
             "[DATABASE_01]" & vbLf & "IPFORMAT=999." & vbLf & "DESCRIPTION=Other" & vbLf & _
-            "[DATABASE_02]" & vbLf & "IPFORMAT=" & vbLf & "DESCRIPTION=Here" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf)
+            "[DATABASE_02]" & vbLf & "IPFORMAT=" & vbLf & "DESCRIPTION=Here" & vbLf & "DATASOURCE=127.0.0.1,1" & vbLf & _
+            "[DATABASE_03]" & vbLf & "IPFORMAT=192.168.100.100." & vbLf)
         Dim Found As ArrayList = ConfigLoader(Ini)
         Assert.Equal(New Object() {2}, Found.ToArray)
         Assert.Equal("Here", CFDescription)
@@ -46,11 +48,12 @@ Public Class FormRulesTests
     Inherits ProgramTest
 
     <Fact>
-    Public Sub ThaiDate2DBDateReadsFixedPositionsAndGivesNothingForShortInput()
+    Public Sub ThaiDate2DBDateReadsFixedPositionsAndRefusesShortInput()
         Dim F As Form1 = OpenMain("acc")
         Assert.Equal("2020-12-25", Run(F, "ThaiDate2DBDate", "25/12/2020"))
         Assert.Equal("2020-12-25", Run(F, "ThaiDate2DBDate", "25-12-2020 10:00"))
-        Assert.Equal("", Run(F, "ThaiDate2DBDate", "5/1/2020"))
+        Assert.Equal("", Run(F, "ThaiDate2DBDate", ""))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Function() Run(F, "ThaiDate2DBDate", "5/1/2020"))
     End Sub
 
     <Fact>

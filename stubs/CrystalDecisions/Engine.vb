@@ -69,6 +69,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _data = data
             _definition = definition
         End Sub
+
+        ''' <summary>Releases the loaded definition and data; a later use loads the definition again.</summary>
+        Public Sub Close()
+            _definition = Nothing
+            _data = Nothing
+            DataSource = Nothing
+        End Sub
     End Class
 
     Public Class ReportClass
