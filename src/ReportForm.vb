@@ -181,10 +181,10 @@ Public Class ReportForm
         _paramFields.Add(objSettingParams(9))
 
         CrystalReportViewer1.ParameterFieldInfo = _paramFields
-        ' The parameter names above must match the ones defined in asset_report, or the viewer
-        ' will not bind them.
         ' The report shown before is closed, so each preview releases the one it replaces.
         If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
+        ' The parameter names above must match the ones defined in asset_report, or the viewer
+        ' will not bind them.
         CrystalReportViewer1.ReportSource = objSettingReport
 
         ' Index 0 is the first logon entry of the report just assigned. The report needs at least
