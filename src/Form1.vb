@@ -1,6 +1,18 @@
 Option Strict Off
 Imports System.Data.SqlClient
 Imports DevExpress.XtraGrid
+Imports DevExpress.XtraEditors.Repository
+Imports System.Runtime.InteropServices.Marshal
+Imports System.Data.SqlTypes
+Imports System.Drawing.Color
+Imports DevExpress.XtraGrid.Views
+Imports DevExpress.XtraEditors
+Imports System.Net.Mail
+Imports System.Drawing.Printing
+Imports DevExpress.XtraGrid.Views.Grid
+Imports DevExpress.Utils.Drawing
+Imports DevExpress.XtraGrid.Views.Base
+Imports DevExpress.XtraGrid.Columns
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
