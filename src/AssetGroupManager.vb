@@ -40,7 +40,7 @@ Public Class AssetGroupManager
     ''' empty code, so a blank code is refused. On a query error it shows the message and returns
     ''' False.
     ''' </summary>
-    Private Function IsExit(ByVal AssetGroup As String, ByVal ExceptType As String) As Boolean
+    Private Function IsExist(ByVal AssetGroup As String, ByVal ExceptType As String) As Boolean
         If AssetGroup = "" Then Return True
         Try
             Me.sqlconn.Open()
@@ -82,10 +82,10 @@ Public Class AssetGroupManager
         For Each r As DataRow In Me.DataTable1.Rows
             If r.RowState = DataRowState.Added Or _
                 r.RowState = DataRowState.Modified Then
-                ' IsExit opens and closes sqlconn itself, so every check runs before the
+                ' IsExist opens and closes sqlconn itself, so every check runs before the
                 ' connection is opened below, because opening a connection that is already open
                 ' throws.
-                If IsExit(r("asset_group").ToString, AssetType) Then
+                If IsExist(r("asset_group").ToString, AssetType) Then
                     MsgBox("หมายเลขหมวดทรัพย์สิน [" & r("asset_group") & _
                     "] นี้มีอยู่ในประเภททรัพย์สินอื่นแล้ว ไม่อนุญาติให้กรอกซ้ำ")
                     Return

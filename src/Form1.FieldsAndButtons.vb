@@ -198,14 +198,14 @@ Partial Public Class Form1
             Try
                 ' The buy date goes through ThaiDate2DBDate and is then parsed with en-US rules. A
                 ' date that does not exist, such as 31/02/2020, shows the error and changes nothing.
-                Dim daytime As DateTime = DateTime.Parse(ThaiDate2DBDate(Me.TbxBuyDate.Text), New CultureInfo("en-US"))
+                Dim BuyDate As DateTime = DateTime.Parse(ThaiDate2DBDate(Me.TbxBuyDate.Text), New CultureInfo("en-US"))
 
                 ' The expiry date is the buy date plus LIFE whole years. For example, 15/03/2020 with
                 ' a life of 5 gives 15/03/2025. Val returns 0 for non-numeric text, so the expiry then
                 ' equals the buy date. CInt rounds, so a life of 5.5 becomes 6. AddYears moves 29 Feb
                 ' to 28 Feb in a non-leap year. The en-US culture keeps the output year Gregorian
                 ' whatever the thread culture is.
-                Me.TbxExpireDate.Text = daytime.AddYears(CInt(Val(Me.TbxLife.Text))).ToString("dd/MM/yyyy", New CultureInfo("en-US"))
+                Me.TbxExpireDate.Text = BuyDate.AddYears(CInt(Val(Me.TbxLife.Text))).ToString("dd/MM/yyyy", New CultureInfo("en-US"))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -360,7 +360,7 @@ Partial Public Class Form1
         ' The server picker is skipped only when the config file lists exactly one server.
         If LstServer.Count = 0 Or LstServer.Count > 1 Then
             FormSelectServer.inipath = INIPATH
-            FormSelectServer.FiltedServerList = LstServer
+            FormSelectServer.FilteredServerList = LstServer
             FormSelectServer.ShowDialog()
         End If
         Login_Form.ShowDialog()
@@ -478,7 +478,7 @@ Partial Public Class Form1
 
                 If AddRow() Then
 
-                    Dim startBegin As Integer
+                    Dim RunNumber As Integer
                     TbxAssetCode.Focus()
 
                     ' With auto-increment on, the running number at the end of the code is raised
@@ -488,15 +488,15 @@ Partial Public Class Form1
                     If Me.CbxOption3.Checked Then
 
                         If CbxTransfered.Checked Then
-                            startBegin = Val(TbxAssetCode.Text.Substring(18, 3)) + 1
+                            RunNumber = Val(TbxAssetCode.Text.Substring(18, 3)) + 1
                             ' Remove followed by append keeps the code's layout only when the
                             ' number is the last part of the string.
                             TbxAssetCode.Text = TbxAssetCode.Text.Remove(18, 3)
-                            TbxAssetCode.Text += startBegin.ToString("000")
+                            TbxAssetCode.Text += RunNumber.ToString("000")
                         Else
-                            startBegin = Val(TbxAssetCode.Text.Substring(16, 4)) + 1
+                            RunNumber = Val(TbxAssetCode.Text.Substring(16, 4)) + 1
                             TbxAssetCode.Text = TbxAssetCode.Text.Remove(16, 4)
-                            TbxAssetCode.Text += startBegin.ToString("0000")
+                            TbxAssetCode.Text += RunNumber.ToString("0000")
                         End If
 
                     End If

@@ -8,15 +8,15 @@ Partial Public Class Form1
     ''' and refocuses the asset that was focused.
     ''' </summary>
     Private Sub btnSaveAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAll.Click
-        Dim ShareCode As String = ""
+        Dim FocusedCode As String = ""
         ' The code is kept only when exactly one row is selected, because ShowTable rebuilds the
         ' grid and the focus would be lost.
         If GridView1.SelectedRowsCount = 1 Then
-            ShareCode = GridView1.GetFocusedRowCellValue("ASSET_CODE").ToString
+            FocusedCode = GridView1.GetFocusedRowCellValue("ASSET_CODE").ToString
         End If
         Dim myRow As DataRow
-        Dim sSavedComplete As Boolean
-        sSavedComplete = False
+        Dim SavedComplete As Boolean
+        SavedComplete = False
         Dim mytransaction As SqlTransaction
         Try
             sqlconn.Open()
@@ -67,19 +67,19 @@ Partial Public Class Form1
             ' Reached only if every row saved; any exception skips the commit, so no row is
             ' committed.
             mytransaction.Commit()
-            sSavedComplete = True
+            SavedComplete = True
         Catch ex As Exception
-            sSavedComplete = False
+            SavedComplete = False
             MsgBox(ex.Message)
         Finally
             sqlconn.Close()
         End Try
 
-        If sSavedComplete = True Then
+        If SavedComplete = True Then
             MsgBox("All data has been saved.")
             ShowTable()
-            If ShareCode <> "" Then
-                Dim gRowIndex As Integer = FindGridRow(GridControl1, GridView1, "ASSET_CODE", ShareCode)
+            If FocusedCode <> "" Then
+                Dim gRowIndex As Integer = FindGridRow(GridControl1, GridView1, "ASSET_CODE", FocusedCode)
                 ' GridControl.InvalidRowHandle is the not-found result; focus then stays where ShowTable left it.
                 If gRowIndex <> DevExpress.XtraGrid.GridControl.InvalidRowHandle Then
                     GridView1.FocusedRowHandle = gRowIndex

@@ -38,7 +38,7 @@ Partial Class PrintForm
     Friend WithEvents LueDepartCode As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents BtnPrintA4 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents NudScip As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NudSkip As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents BtnPrintA4Cont As DevExpress.XtraEditors.SimpleButton
@@ -89,7 +89,7 @@ Partial Class PrintForm
         Me.BtnPrintA4 = New DevExpress.XtraEditors.SimpleButton
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label4 = New System.Windows.Forms.Label
-        Me.NudScip = New System.Windows.Forms.NumericUpDown
+        Me.NudSkip = New System.Windows.Forms.NumericUpDown
         Me.Label5 = New System.Windows.Forms.Label
         Me.BtnPrintA4Cont = New DevExpress.XtraEditors.SimpleButton
         Me.Label6 = New System.Windows.Forms.Label
@@ -123,7 +123,7 @@ Partial Class PrintForm
         CType(Me.LueAssetGroup.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LueDepartCode.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
-        CType(Me.NudScip, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NudSkip, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -350,7 +350,7 @@ Partial Class PrintForm
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label4)
-        Me.GroupBox1.Controls.Add(Me.NudScip)
+        Me.GroupBox1.Controls.Add(Me.NudSkip)
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Location = New System.Drawing.Point(288, 8)
         Me.GroupBox1.Name = "GroupBox1"
@@ -367,13 +367,13 @@ Partial Class PrintForm
         Me.Label4.TabIndex = 1
         Me.Label4.Text = "เว้นว่างส่วนบน"
         '
-        'NudScip
+        'NudSkip
         '
-        Me.NudScip.Location = New System.Drawing.Point(112, 16)
-        Me.NudScip.Maximum = New Decimal(New Integer() {23, 0, 0, 0})
-        Me.NudScip.Name = "NudScip"
-        Me.NudScip.Size = New System.Drawing.Size(48, 20)
-        Me.NudScip.TabIndex = 0
+        Me.NudSkip.Location = New System.Drawing.Point(112, 16)
+        Me.NudSkip.Maximum = New Decimal(New Integer() {23, 0, 0, 0})
+        Me.NudSkip.Name = "NudSkip"
+        Me.NudSkip.Size = New System.Drawing.Size(48, 20)
+        Me.NudSkip.TabIndex = 0
         '
         'Label5
         '
@@ -667,7 +667,7 @@ Partial Class PrintForm
         CType(Me.LueAssetGroup.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LueDepartCode.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
-        CType(Me.NudScip, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NudSkip, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()

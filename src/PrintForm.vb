@@ -188,9 +188,9 @@ Partial Public Class PrintForm
             adapter.Fill(stickera4.DataTable1)
 
             Dim row As DataRow
-            ' Blank rows put at the front push the first real sticker down by NudScip places, so a
-            ' sheet whose top labels are already used can be fed again. NudScip stops at 23.
-            For i As Integer = 1 To Convert.ToInt32(NudScip.Value)
+            ' Blank rows put at the front push the first real sticker down by NudSkip places, so a
+            ' sheet whose top labels are already used can be fed again. NudSkip stops at 23.
+            For i As Integer = 1 To Convert.ToInt32(NudSkip.Value)
                 row = stickera4.DataTable1.NewRow
                 stickera4.DataTable1.Rows.InsertAt(row, 0)
             Next

@@ -17,7 +17,7 @@ Partial Public Class SearchForm
     Friend WithEvents TbxDesc As DevExpress.XtraEditors.TextEdit
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents LueAssetGroup As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LueAssetType As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents sqlconn As System.Data.SqlClient.SqlConnection
@@ -66,7 +66,7 @@ Partial Public Class SearchForm
         Me.TbxDesc = New DevExpress.XtraEditors.TextEdit
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label22 = New System.Windows.Forms.Label
-        Me.LueAssetGroup = New DevExpress.XtraEditors.LookUpEdit
+        Me.LueAssetType = New DevExpress.XtraEditors.LookUpEdit
         Me.Label3 = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.sqlconn = New System.Data.SqlClient.SqlConnection
@@ -106,7 +106,7 @@ Partial Public Class SearchForm
         Me.DataSet1 = New System.Data.DataSet
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TbxDesc.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.LueAssetGroup.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LueAssetType.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -181,21 +181,21 @@ Partial Public Class SearchForm
         Me.Label22.Text = "หมวดทรัพย์สิน"
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LueAssetGroup
+        'LueAssetType
         '
-        Me.LueAssetGroup.EnterMoveNextControl = True
-        Me.LueAssetGroup.Location = New System.Drawing.Point(32, 132)
-        Me.LueAssetGroup.Name = "LueAssetGroup"
-        Me.LueAssetGroup.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.True
-        Me.LueAssetGroup.Properties.Appearance.BackColor = System.Drawing.Color.Honeydew
-        Me.LueAssetGroup.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!)
-        Me.LueAssetGroup.Properties.Appearance.Options.UseBackColor = True
-        Me.LueAssetGroup.Properties.Appearance.Options.UseFont = True
-        Me.LueAssetGroup.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", 10, True, True, False, DevExpress.Utils.HorzAlignment.Center, Nothing)})
-        Me.LueAssetGroup.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("", "Asset Type", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.None), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("", "Asset Type Name", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.None)})
-        Me.LueAssetGroup.Properties.NullText = ""
-        Me.LueAssetGroup.Size = New System.Drawing.Size(96, 22)
-        Me.LueAssetGroup.TabIndex = 40
+        Me.LueAssetType.EnterMoveNextControl = True
+        Me.LueAssetType.Location = New System.Drawing.Point(32, 132)
+        Me.LueAssetType.Name = "LueAssetType"
+        Me.LueAssetType.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.True
+        Me.LueAssetType.Properties.Appearance.BackColor = System.Drawing.Color.Honeydew
+        Me.LueAssetType.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!)
+        Me.LueAssetType.Properties.Appearance.Options.UseBackColor = True
+        Me.LueAssetType.Properties.Appearance.Options.UseFont = True
+        Me.LueAssetType.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo, "", 10, True, True, False, DevExpress.Utils.HorzAlignment.Center, Nothing)})
+        Me.LueAssetType.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("", "Asset Type", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.None), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("", "Asset Type Name", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near, DevExpress.Data.ColumnSortOrder.None)})
+        Me.LueAssetType.Properties.NullText = ""
+        Me.LueAssetType.Size = New System.Drawing.Size(96, 22)
+        Me.LueAssetType.TabIndex = 40
         '
         'Label3
         '
@@ -546,7 +546,7 @@ Partial Public Class SearchForm
         Me.Controls.Add(Me.TbxDesc)
         Me.Controls.Add(Me.Label10)
         Me.Controls.Add(Me.Label22)
-        Me.Controls.Add(Me.LueAssetGroup)
+        Me.Controls.Add(Me.LueAssetType)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -558,7 +558,7 @@ Partial Public Class SearchForm
         Me.Text = "SearchForm"
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TbxDesc.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.LueAssetGroup.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LueAssetType.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataTable1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -14,16 +14,16 @@ Partial Public Class SearchForm
 
     Private Function ShowTable() As Boolean
 
-        Dim strSql As String
+        Dim AssetType As String
         Dim sqlcmd As SqlCommand = sqlconn.CreateCommand
         Dim da As New SqlDataAdapter
 
-        strSql = LueAssetGroup.Text
+        AssetType = LueAssetType.Text
 
         ' Characters 10 to 15 of ASSET_CODE must match the group code for a row to join. Dates
         ' come back as dd/mm/yyyy text, so the grid shows them as text.
         sqlcmd.CommandText = " SELECT CONVERT(VARCHAR(20),BUY_DATE,103) BUY_DATE, CONVERT(VARCHAR(20),EXPIRE_DATE,103) EXPIRE_DATE, CONVERT(VARCHAR(20),BEGIN_DATE,103) BEGIN_DATE, CONVERT(VARCHAR(20),END_DATE,103) END_DATE, AI.ASSET_CODE, AI.ASSET_GROUP, AI.ASSET_TYPE, AI.AC_CODE,AG.ASSET_GROUP_DESC,AI.PURCHASE_CODE,AI.MODEL,AI.QTY,AI.PRICE,AI.REF,AI.LIFE,AI.REMARK, AI.CANCEL_FLAG  FROM SOLDEVO_ITEM AI, SOLDEVO_GROUP AG WHERE  SUBSTRING(AI.ASSET_CODE,10,6) = AG.ASSET_GROUP AND AI.ASSET_TYPE = @ASSET_TYPE ORDER BY AI.ASSET_CODE DESC"
-        sqlcmd.Parameters.Add(New SqlParameter("@ASSET_TYPE", strSql))
+        sqlcmd.Parameters.Add(New SqlParameter("@ASSET_TYPE", AssetType))
 
         da.SelectCommand = sqlcmd
         ' Clearing first drops the previous category's rows, which Fill would otherwise keep.
@@ -38,10 +38,10 @@ Partial Public Class SearchForm
 
     End Function
 
-    Private Sub LueAssetGroup_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LueAssetGroup.Leave
+    Private Sub LueAssetType_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LueAssetType.Leave
 
         ' An empty entry leaves the description and grid as they were.
-        If LueAssetGroup.Text = "" Then
+        If LueAssetType.Text = "" Then
             Exit Sub
         End If
 
@@ -49,7 +49,7 @@ Partial Public Class SearchForm
             sqlconn.Open()
             Dim sqlCmd As SqlCommand = sqlconn.CreateCommand
             sqlCmd.CommandText = "SELECT desc_thai FROM SOLDEVO_TYPE WHERE ASSET_TYPE = @ASSET_TYPE"
-            sqlCmd.Parameters.Add(New SqlParameter("@ASSET_TYPE", LueAssetGroup.Text))
+            sqlCmd.Parameters.Add(New SqlParameter("@ASSET_TYPE", LueAssetType.Text))
             Dim sqlReader As SqlDataReader = sqlCmd.ExecuteReader
             ' With no match, the previous description stays shown.
             If sqlReader.Read Then TbxDesc.Text = CStr(sqlReader.Item("desc_thai"))
@@ -85,13 +85,13 @@ Partial Public Class SearchForm
             'ดึง ข้อมูล จาก dataadapter มา ใส่ ไว้ใน datatable
             da.Fill(dt)
             'กำหนดให้ lookupedit มี datasource เป็น datatable 
-            LueAssetGroup.Properties.DataSource = dt
+            LueAssetType.Properties.DataSource = dt
             'กำหนดให้Field ที่ แสดงข้อมูล 
-            LueAssetGroup.Properties.Columns.Item(0).FieldName = "asset_type"
-            LueAssetGroup.Properties.Columns.Item(1).FieldName = "desc_thai"
+            LueAssetType.Properties.Columns.Item(0).FieldName = "asset_type"
+            LueAssetType.Properties.Columns.Item(1).FieldName = "desc_thai"
             ' Text then holds the asset_type code used as the query parameter.
-            LueAssetGroup.Properties.DisplayMember = "asset_type"
-            LueAssetGroup.Properties.ValueMember = "asset_type"
+            LueAssetType.Properties.DisplayMember = "asset_type"
+            LueAssetType.Properties.ValueMember = "asset_type"
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally

@@ -1,13 +1,13 @@
 ''' <summary>
 ''' Lists the DATABASE_nn sections of the INI file by their DESCRIPTION and sets the CF values of
-''' Configuration from the one chosen. An empty FiltedServerList lists every section from 1 to
+''' Configuration from the one chosen. An empty FilteredServerList lists every section from 1 to
 ''' GENERAL/DATABASE_COUNT.
 ''' </summary>
 Public Class SelectServerForm
     Inherits System.Windows.Forms.Form
 
     Public inipath As String
-    Public FiltedServerList As New ArrayList
+    Public FilteredServerList As New ArrayList
 
 #Region " Windows Form Designer generated code "
 
@@ -51,8 +51,8 @@ Public Class SelectServerForm
         Objini = New IniFile(inipath)
         Servers.Clear()
         LstServer.Items.Clear()
-        If FiltedServerList.Count > 0 Then
-            Servers.AddRange(FiltedServerList)
+        If FilteredServerList.Count > 0 Then
+            Servers.AddRange(FilteredServerList)
         Else
             For i As Integer = 1 To Val(Objini.GetString("GENERAL", "DATABASE_COUNT", "5"))
                 Servers.Add(i)

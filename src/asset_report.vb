@@ -32,7 +32,7 @@ Public Class asset_report
     ''' </summary>
     <Browsable(False)> _
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
-    Public ReadOnly Property TSection4() As _
+    Public ReadOnly Property Section4() As _
       CrystalDecisions.CrystalReports.Engine.Section
         Get
             ' Sections are indexed from 0 in report order. Adding, removing or moving a section in
@@ -43,7 +43,7 @@ Public Class asset_report
 
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
     <Browsable(False)> _
-    Public ReadOnly Property TSection1() As _
+    Public ReadOnly Property Section1() As _
       CrystalDecisions.CrystalReports.Engine.Section
         Get
             Return Me.ReportDefinition.Sections(1)
@@ -79,7 +79,7 @@ Public Class asset_report
 
     <Browsable(False)> _
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
-    Public ReadOnly Property TSection3() As _
+    Public ReadOnly Property Section3() As _
       CrystalDecisions.CrystalReports.Engine.Section
         Get
             Return Me.ReportDefinition.Sections(5)
@@ -115,7 +115,7 @@ Public Class asset_report
 
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
     <Browsable(False)> _
-    Public ReadOnly Property TSection5() As _
+    Public ReadOnly Property Section5() As _
       CrystalDecisions.CrystalReports.Engine.Section
         Get
             Return Me.ReportDefinition.Sections(9)
@@ -124,7 +124,7 @@ Public Class asset_report
 
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
     <Browsable(False)> _
-    Public ReadOnly Property TSection2() As _
+    Public ReadOnly Property Section2() As _
       CrystalDecisions.CrystalReports.Engine.Section
         Get
             Return Me.ReportDefinition.Sections(10)

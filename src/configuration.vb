@@ -58,7 +58,7 @@ Module Configuration
             IpArray.Add(Objini.GetString("DATABASE_" & i.ToString("00"), "IPFORMAT", "192.168.1"))
         Next
         '----- check ip computer with configfile
-        Dim FoundFlag As Integer = 0
+        Dim FoundSection As Integer = 0
         Dim ipformat As String
         For i = 0 To IpArray.Count - 1
             ipformat = Left(ComputerIpStr, IpArray(i).ToString.Length)
@@ -68,13 +68,13 @@ Module Configuration
         Next
         If ConfigLoader.Count = 0 Then Exit Function
         If ConfigLoader.Count = 1 Then
-            FoundFlag = ConfigLoader.Item(0)
+            FoundSection = ConfigLoader.Item(0)
             Try
-                CFDescription = Objini.GetString("DATABASE_" & FoundFlag.ToString("00"), "DESCRIPTION", "")
-                CFDataSource = Objini.GetString("DATABASE_" & FoundFlag.ToString("00"), "DATASOURCE", "DBSERVER01")
-                CFDatabase = Objini.GetString("DATABASE_" & FoundFlag.ToString("00"), "DATABASE_ACCOUNT", "CS_ACCOUNT")
-                CFUser = Objini.GetString("DATABASE_" & FoundFlag.ToString("00"), "SQLUSER", "sa")
-                CFPasswd = Objini.GetString("DATABASE_" & FoundFlag.ToString("00"), "SQLPASSWD", "<password>")
+                CFDescription = Objini.GetString("DATABASE_" & FoundSection.ToString("00"), "DESCRIPTION", "")
+                CFDataSource = Objini.GetString("DATABASE_" & FoundSection.ToString("00"), "DATASOURCE", "DBSERVER01")
+                CFDatabase = Objini.GetString("DATABASE_" & FoundSection.ToString("00"), "DATABASE_ACCOUNT", "CS_ACCOUNT")
+                CFUser = Objini.GetString("DATABASE_" & FoundSection.ToString("00"), "SQLUSER", "sa")
+                CFPasswd = Objini.GetString("DATABASE_" & FoundSection.ToString("00"), "SQLPASSWD", "<password>")
 
             Catch ex As Exception
                 MsgBox(ex.Message)

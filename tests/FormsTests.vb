@@ -80,9 +80,9 @@ Public Class FormsTests
     <Fact>
     Public Sub SearchFormListsTheAssetsOfAType()
         Dim F As SearchForm = Open(Of SearchForm)()
-        Assert.Equal(8, CType(F.LueAssetGroup.Properties.DataSource, DataTable).Rows.Count)
-        F.LueAssetGroup.Text = "5"
-        Run(F, "LueAssetGroup_Leave")
+        Assert.Equal(8, CType(F.LueAssetType.Properties.DataSource, DataTable).Rows.Count)
+        F.LueAssetType.Text = "5"
+        Run(F, "LueAssetType_Leave")
         Assert.Equal("เครื่องใช้ อุปกรณ์สำนักงาน", F.TbxDesc.Text)
         Assert.Equal(5, F.DataTable1.Rows.Count)
     End Sub
@@ -107,7 +107,7 @@ Public Class FormsTests
             Assert.Equal(3, Rows.Length)
             Assert.Equal(ChrW(204) & "6401-H01-PRN001-0002", Rows.First(Function(R) R("ASSET_CODE") = "6401-H01-PRN001-0002")("ASSET_CODE_BARCODE").ToString.Substring(0, 21))
 
-            F.NudScip.Value = 23
+            F.NudSkip.Value = 23
             Run(F, "BtnPrintA4_Click")
             Run(F, "BtnPreviewDefault_Click")
             Run(F, "BtnAddPrint_Click")
