@@ -149,7 +149,7 @@ Partial Public Class Form1
             TbxEndDate.Text = GridView1.GetFocusedRowCellValue("END_DATE").ToString
             TbxRemark.Text = GridView1.GetFocusedRowCellValue("REMARK").ToString
             tbxLocation.Text = GridView1.GetFocusedRowCellValue("LOCATION").ToString
-            CbxIsReportDisplay.Checked = IIf(GridView1.GetFocusedRowCellValue("REPORT_DP_FLAG").ToString = "*", True, False)
+            CbxIsReportDisplay.Checked = (GridView1.GetFocusedRowCellValue("REPORT_DP_FLAG").ToString = "*")
             ' "account" enables only the accounting fields and leaves Model, Qty, Price, REF and
             ' Remark in their previous state. Any other role value changes no Enabled flags.
             If UserDEP = "normal" Or UserDEP = "purchase" Then

@@ -126,7 +126,7 @@ Partial Public Class Form1
             Me.TbxEndDate.Text = Me.GridView1.GetFocusedRowCellValue("END_DATE").ToString
             Me.TbxRemark.Text = Me.GridView1.GetFocusedRowCellValue("REMARK").ToString
             Me.tbxLocation.Text = Me.GridView1.GetFocusedRowCellValue("LOCATION").ToString
-            Me.CbxIsReportDisplay.Checked = IIf(Me.GridView1.GetFocusedRowCellValue("REPORT_DP_FLAG").ToString = "*", True, False)
+            Me.CbxIsReportDisplay.Checked = (Me.GridView1.GetFocusedRowCellValue("REPORT_DP_FLAG").ToString = "*")
 
             ' In the "normal" and "purchase" roles, the purchase, cost and date fields are locked
             ' on an existing asset. The "account" role unlocks them. Any other role leaves the

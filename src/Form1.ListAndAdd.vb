@@ -209,7 +209,7 @@ Partial Public Class Form1
                 myCommand.Parameters.Add("@TRANS_FLAG", IIf(CbxTransfered.Checked, "*", DBNull.Value))
                 myCommand.Parameters.Add("@REPORT_DP_FLAG", IIf(CbxIsReportDisplay.Checked, "*", DBNull.Value))
                 ' LOCATION is sent as an empty string rather than NULL when blank.
-                myCommand.Parameters.Add("@LOCATION", IIf(tbxLocation.Text = "", "", tbxLocation.Text))
+                myCommand.Parameters.Add("@LOCATION", tbxLocation.Text)
 
                 myCommand.Parameters.Add("@USER_ID", LoginUser)
 
@@ -246,7 +246,7 @@ Partial Public Class Form1
             Day = ThDate.Substring(0, 2)
             Month = ThDate.Substring(3, 2)
             Year = ThDate.Substring(6, 4)
-            Return "" & Year & "-" & Month & "-" & Day & ""
+            Return Year & "-" & Month & "-" & Day
         Catch ex As Exception
             Throw
         End Try
@@ -263,7 +263,7 @@ Partial Public Class Form1
             Day = DBDate.Substring(8, 2)
             Month = DBDate.Substring(5, 2)
             Year = DBDate.Substring(0, 4)
-            Return "" & Day & "/" & Month & "/" & Year & ""
+            Return Day & "/" & Month & "/" & Year
         Catch ex As Exception
             Return ""
         End Try

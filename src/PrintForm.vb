@@ -65,7 +65,7 @@ Partial Public Class PrintForm
     Private Sub PrintForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The connection string must be set before the two bind calls, because both of them open
         ' sqlconn.
-        sqlconn.ConnectionString = CStr(Configuration.GetSqlConnString())
+        sqlconn.ConnectionString = Configuration.GetSqlConnString()
         Call BindAssetGroup()
         Call BindDepartment()
 

@@ -161,7 +161,7 @@ Public Class ReportForm
         objSettingParams(7) = New CrystalDecisions.Shared.ParameterField
         objSettingParams(7).ParameterFieldName = "AssetName"
         objSettingValue(7) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(7).Value = IIf(tbxAssetName.Text = "", "", tbxAssetName.Text)
+        objSettingValue(7).Value = tbxAssetName.Text
         objSettingParams(7).CurrentValues.Add(objSettingValue(7))
         _paramFields.Add(objSettingParams(7))
 

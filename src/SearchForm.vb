@@ -102,7 +102,7 @@ Partial Public Class SearchForm
     Private Sub SearchForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Must be set before BindAssetGroup opens the connection.
-        sqlconn.ConnectionString = CStr(Configuration.GetSqlConnString())
+        sqlconn.ConnectionString = Configuration.GetSqlConnString()
         BindAssetGroup()
 
     End Sub

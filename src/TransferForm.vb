@@ -148,7 +148,7 @@ Public Class TransferForm
             If GridView1.RowCount > 0 Then
                 ' "*" marks a cancelled asset, the same value the check column and the grey row
                 ' style use. A DBNull flag reads as "" and counts as active.
-                Dim value As Object = GridView1.GetFocusedRowCellValue("CANCEL_FLAG").ToString()
+                Dim value As String = GridView1.GetFocusedRowCellValue("CANCEL_FLAG").ToString()
                 If value = "*" Then
                     BtnTransOut.Enabled = False
                 Else
@@ -160,7 +160,7 @@ Public Class TransferForm
 
     Private Sub GridView1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView1.GotFocus
         If GridView1.RowCount > 0 Then
-            Dim value As Object = GridView1.GetFocusedRowCellValue("CANCEL_FLAG").ToString()
+            Dim value As String = GridView1.GetFocusedRowCellValue("CANCEL_FLAG").ToString()
             If value = "*" Then
                 BtnTransOut.Enabled = False
             Else
@@ -171,18 +171,14 @@ Public Class TransferForm
 
 
     Private Sub BtnTransOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTransOut.Click
-        Dim DialogRes As DialogResult
         ' No is the default button, so pressing Enter does not transfer.
-        DialogRes = MessageBox.Show("ต้องการโอนทรัพย์สินนี้ออกหรือไม่", "ยืนยันการโอนออก", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-        If DialogRes = DialogResult.Yes Then
+        If MessageBox.Show("ต้องการโอนทรัพย์สินนี้ออกหรือไม่", "ยืนยันการโอนออก", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             Try
                 sqlconn.Open()
                 Dim comm As SqlClient.SqlCommand = sqlconn.CreateCommand()
                 comm.CommandType = CommandType.StoredProcedure
                 comm.CommandText = "[ASSET_TRANSFER]"
-                Dim aCode As String
-                aCode = GridView1.GetFocusedRowCellValue("ASSET_CODE").ToString
-                comm.Parameters.Add("@P_ASSET_CODE", aCode)
+                comm.Parameters.Add("@P_ASSET_CODE", GridView1.GetFocusedRowCellValue("ASSET_CODE").ToString)
                 ' The text is prefixed, e.g. "Branch A" becomes "TRANSFERD TO Branch A". An empty
                 ' box still sends the prefix.
                 comm.Parameters.Add("@P_TRANSFER_TO", "TRANSFERD TO " & TbxOutTo.Text)

@@ -261,9 +261,7 @@ Public Class Cachedasset_report
     Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         ' Nothing means no custom key is supplied, so the caching layer falls back to its own
         ' keying.
-        Dim key As String = Nothing
-
-        Return key
+        Return Nothing
     End Function
 
 End Class

@@ -83,10 +83,8 @@ Module Configuration
 
     End Function
 
-    Public Function GetSqlConnString()
-        Dim Connstring As String
-        Connstring = "workstation id=" & CFDataSource & ";packet size=4096;user id=" & CFUser & ";Password=" & CFPasswd _
+    Public Function GetSqlConnString() As String
+        Return "workstation id=" & CFDataSource & ";packet size=4096;user id=" & CFUser & ";Password=" & CFPasswd _
                                 & ";data source=" & CFDataSource & ";persist security info=False;initial catalog=" & CFDatabase
-        Return Connstring
     End Function
 End Module
