@@ -481,7 +481,7 @@ Partial Public Class Form1
 
         ' All department ids are joined with "|" so they become regex alternatives in the code
         ' mask. For example, ids A and B give "A|B".
-        Dim tag As String = ""
+        Dim DepartmentIds As String = ""
 
         Try
             sqlconn.Open()
@@ -490,11 +490,11 @@ Partial Public Class Form1
             Dim sdr As SqlClient.SqlDataReader
             sdr = sql.ExecuteReader
             While sdr.Read
-                tag = tag & sdr("department_id") & "|"
+                DepartmentIds = DepartmentIds & sdr("department_id") & "|"
             End While
             ' Drops the trailing "|". With no departments, Remove is called with -1 and throws, so
             ' the error is shown and the mask gets an empty group.
-            tag = tag.Remove(tag.Length - 1, 1)
+            DepartmentIds = DepartmentIds.Remove(DepartmentIds.Length - 1, 1)
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
@@ -505,9 +505,9 @@ Partial Public Class Form1
             ' A transferred code ends in one of W, N or S, then a letter and three digits. A
             ' normal code ends in four digits. The mask is rebuilt on every toggle, so it always
             ' matches the checkbox.
-            Me.TbxAssetCode.Properties.Mask.EditMask = "(\d\d[01]\d)-(" & tag & ")-([A-Z0-9]{6})-([WNS][A-Z]\d\d\d)"
+            Me.TbxAssetCode.Properties.Mask.EditMask = "(\d\d[01]\d)-(" & DepartmentIds & ")-([A-Z0-9]{6})-([WNS][A-Z]\d\d\d)"
         Else
-            Me.TbxAssetCode.Properties.Mask.EditMask = "(\d\d[01]\d)-(" & tag & ")-([A-Z0-9]{6})-(\d\d\d\d)"
+            Me.TbxAssetCode.Properties.Mask.EditMask = "(\d\d[01]\d)-(" & DepartmentIds & ")-([A-Z0-9]{6})-(\d\d\d\d)"
         End If
 
         ' The mask changes even when no group is selected. Only the code suggestion needs a group.

@@ -335,13 +335,13 @@ Partial Public Class Form1
                                  ByVal GridViewCtr As DevExpress.XtraGrid.Views.Grid.GridView, _
                                  ByVal ColumnName As String, _
                                  ByVal SearchText As String) As Integer
-        Dim myControl As DevExpress.XtraGrid.Views.Base.ColumnView = CType(GridCtr.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+        Dim myView As DevExpress.XtraGrid.Views.Base.ColumnView = CType(GridCtr.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
         ' 0 is returned if the column lookup throws.
         FindGridRow = 0
         Try
-            Dim myColumn As DevExpress.XtraGrid.Columns.GridColumn = myControl.Columns(ColumnName)
+            Dim myColumn As DevExpress.XtraGrid.Columns.GridColumn = myView.Columns(ColumnName)
 
-            FindGridRow = myControl.LocateByValue(0, myColumn, SearchText)
+            FindGridRow = myView.LocateByValue(0, myColumn, SearchText)
 
             ' if Value not found, LocateByValue method will return with Value = -2147483648
             GridViewCtr.FocusedRowHandle = FindGridRow

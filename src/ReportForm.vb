@@ -99,93 +99,93 @@ Public Class ReportForm
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
         Dim _paramFields As CrystalDecisions.Shared.ParameterFields = New CrystalDecisions.Shared.ParameterFields()
 
-        Dim objSettingParams(20) As CrystalDecisions.Shared.ParameterField
+        Dim objParams(20) As CrystalDecisions.Shared.ParameterField
 
-        Dim objSettingValue(20) As CrystalDecisions.Shared.ParameterDiscreteValue
+        Dim objValues(20) As CrystalDecisions.Shared.ParameterDiscreteValue
 
-        Dim objSettingReport As New asset_report()
+        Dim objReport As New asset_report()
 
-        objSettingParams(0) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(0).ParameterFieldName = "AssetType"
-        objSettingValue(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objParams(0) = New CrystalDecisions.Shared.ParameterField
+        objParams(0).ParameterFieldName = "AssetType"
+        objValues(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
         ' Empty filters are sent as "0", except AssetName, which stays "". The report must treat
         ' those values as "all", as the note in Label3 tells users.
-        objSettingValue(0).Value = IIf(TbxAssetType.Text = "", "0", TbxAssetType.Text)
-        objSettingParams(0).CurrentValues.Add(objSettingValue(0))
-        _paramFields.Add(objSettingParams(0))
+        objValues(0).Value = IIf(TbxAssetType.Text = "", "0", TbxAssetType.Text)
+        objParams(0).CurrentValues.Add(objValues(0))
+        _paramFields.Add(objParams(0))
 
-        objSettingParams(1) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(1).ParameterFieldName = "AcCode"
-        objSettingValue(1) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(1).Value = IIf(TbxACCode.Text = "", "0", TbxACCode.Text)
-        objSettingParams(1).CurrentValues.Add(objSettingValue(1))
-        _paramFields.Add(objSettingParams(1))
+        objParams(1) = New CrystalDecisions.Shared.ParameterField
+        objParams(1).ParameterFieldName = "AcCode"
+        objValues(1) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(1).Value = IIf(TbxACCode.Text = "", "0", TbxACCode.Text)
+        objParams(1).CurrentValues.Add(objValues(1))
+        _paramFields.Add(objParams(1))
 
-        objSettingParams(2) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(2).ParameterFieldName = "AssetCode"
-        objSettingValue(2) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(2).Value = IIf(LueAssetGroup.Text = "", "0", LueAssetGroup.Text)
-        objSettingParams(2).CurrentValues.Add(objSettingValue(2))
-        _paramFields.Add(objSettingParams(2))
+        objParams(2) = New CrystalDecisions.Shared.ParameterField
+        objParams(2).ParameterFieldName = "AssetCode"
+        objValues(2) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(2).Value = IIf(LueAssetGroup.Text = "", "0", LueAssetGroup.Text)
+        objParams(2).CurrentValues.Add(objValues(2))
+        _paramFields.Add(objParams(2))
 
-        objSettingParams(3) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(3).ParameterFieldName = "BDate"
-        objSettingValue(3) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objParams(3) = New CrystalDecisions.Shared.ParameterField
+        objParams(3).ParameterFieldName = "BDate"
+        objValues(3) = New CrystalDecisions.Shared.ParameterDiscreteValue
         ' BDate and EDate take the converted yyyy-MM-dd text. An empty or too-short date is sent
         ' as "".
-        objSettingValue(3).Value = ThaiDate2DBDate(TbxBuyDateFrom.Text)
-        objSettingParams(3).CurrentValues.Add(objSettingValue(3))
-        _paramFields.Add(objSettingParams(3))
+        objValues(3).Value = ThaiDate2DBDate(TbxBuyDateFrom.Text)
+        objParams(3).CurrentValues.Add(objValues(3))
+        _paramFields.Add(objParams(3))
 
-        objSettingParams(4) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(4).ParameterFieldName = "EDate"
-        objSettingValue(4) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(4).Value = ThaiDate2DBDate(TbxBuyDateTo.Text)
-        objSettingParams(4).CurrentValues.Add(objSettingValue(4))
-        _paramFields.Add(objSettingParams(4))
+        objParams(4) = New CrystalDecisions.Shared.ParameterField
+        objParams(4).ParameterFieldName = "EDate"
+        objValues(4) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(4).Value = ThaiDate2DBDate(TbxBuyDateTo.Text)
+        objParams(4).CurrentValues.Add(objValues(4))
+        _paramFields.Add(objParams(4))
 
-        objSettingParams(5) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(5).ParameterFieldName = "DepartmentCode"
-        objSettingValue(5) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(5).Value = IIf(LueDepartCode.Text = "", "0", LueDepartCode.Text)
-        objSettingParams(5).CurrentValues.Add(objSettingValue(5))
-        _paramFields.Add(objSettingParams(5))
+        objParams(5) = New CrystalDecisions.Shared.ParameterField
+        objParams(5).ParameterFieldName = "DepartmentCode"
+        objValues(5) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(5).Value = IIf(LueDepartCode.Text = "", "0", LueDepartCode.Text)
+        objParams(5).CurrentValues.Add(objValues(5))
+        _paramFields.Add(objParams(5))
 
-        objSettingParams(6) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(6).ParameterFieldName = "AcCodeTo"
-        objSettingValue(6) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(6).Value = IIf(TbxACCodeTo.Text = "", "0", TbxACCodeTo.Text)
-        objSettingParams(6).CurrentValues.Add(objSettingValue(6))
-        _paramFields.Add(objSettingParams(6))
+        objParams(6) = New CrystalDecisions.Shared.ParameterField
+        objParams(6).ParameterFieldName = "AcCodeTo"
+        objValues(6) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(6).Value = IIf(TbxACCodeTo.Text = "", "0", TbxACCodeTo.Text)
+        objParams(6).CurrentValues.Add(objValues(6))
+        _paramFields.Add(objParams(6))
 
-        objSettingParams(7) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(7).ParameterFieldName = "AssetName"
-        objSettingValue(7) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(7).Value = tbxAssetName.Text
-        objSettingParams(7).CurrentValues.Add(objSettingValue(7))
-        _paramFields.Add(objSettingParams(7))
+        objParams(7) = New CrystalDecisions.Shared.ParameterField
+        objParams(7).ParameterFieldName = "AssetName"
+        objValues(7) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(7).Value = tbxAssetName.Text
+        objParams(7).CurrentValues.Add(objValues(7))
+        _paramFields.Add(objParams(7))
 
-        objSettingParams(8) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(8).ParameterFieldName = "BeginDate"
-        objSettingValue(8) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objParams(8) = New CrystalDecisions.Shared.ParameterField
+        objParams(8).ParameterFieldName = "BeginDate"
+        objValues(8) = New CrystalDecisions.Shared.ParameterDiscreteValue
         ' BeginDate and EndDate take the typed text exactly as entered, without conversion.
-        objSettingValue(8).Value = TbxBuyDateFrom.Text
-        objSettingParams(8).CurrentValues.Add(objSettingValue(8))
-        _paramFields.Add(objSettingParams(8))
+        objValues(8).Value = TbxBuyDateFrom.Text
+        objParams(8).CurrentValues.Add(objValues(8))
+        _paramFields.Add(objParams(8))
 
-        objSettingParams(9) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(9).ParameterFieldName = "EndDate"
-        objSettingValue(9) = New CrystalDecisions.Shared.ParameterDiscreteValue
-        objSettingValue(9).Value = TbxBuyDateTo.Text
-        objSettingParams(9).CurrentValues.Add(objSettingValue(9))
-        _paramFields.Add(objSettingParams(9))
+        objParams(9) = New CrystalDecisions.Shared.ParameterField
+        objParams(9).ParameterFieldName = "EndDate"
+        objValues(9) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objValues(9).Value = TbxBuyDateTo.Text
+        objParams(9).CurrentValues.Add(objValues(9))
+        _paramFields.Add(objParams(9))
 
         CrystalReportViewer1.ParameterFieldInfo = _paramFields
         ' The report shown before is closed, so each preview releases the one it replaces.
         If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
         ' The parameter names above must match the ones defined in asset_report, or the viewer
         ' will not bind them.
-        CrystalReportViewer1.ReportSource = objSettingReport
+        CrystalReportViewer1.ReportSource = objReport
 
         ' Index 0 is the first logon entry of the report just assigned. The report needs at least
         ' one, or this line throws.
@@ -214,25 +214,25 @@ Public Class ReportForm
     Private Sub BtnPreview2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview2.Click
         Dim _paramFields As CrystalDecisions.Shared.ParameterFields = New CrystalDecisions.Shared.ParameterFields()
 
-        Dim objSettingParams(1) As CrystalDecisions.Shared.ParameterField
+        Dim objParams(1) As CrystalDecisions.Shared.ParameterField
 
-        Dim objSettingValue(1) As CrystalDecisions.Shared.ParameterDiscreteValue
+        Dim objValues(1) As CrystalDecisions.Shared.ParameterDiscreteValue
 
-        Dim objSettingReport As New Report_AssetGroup()
+        Dim objReport As New Report_AssetGroup()
 
-        objSettingParams(0) = New CrystalDecisions.Shared.ParameterField
-        objSettingParams(0).ParameterFieldName = "AssetType"
-        objSettingValue(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
+        objParams(0) = New CrystalDecisions.Shared.ParameterField
+        objParams(0).ParameterFieldName = "AssetType"
+        objValues(0) = New CrystalDecisions.Shared.ParameterDiscreteValue
         ' Reads tbxAssetType3, the box inside Panel1 beside this button, and sends "0" when it is
         ' empty.
-        objSettingValue(0).Value = IIf(tbxAssetType3.Text = "", "0", tbxAssetType3.Text)
-        objSettingParams(0).CurrentValues.Add(objSettingValue(0))
-        _paramFields.Add(objSettingParams(0))
+        objValues(0).Value = IIf(tbxAssetType3.Text = "", "0", tbxAssetType3.Text)
+        objParams(0).CurrentValues.Add(objValues(0))
+        _paramFields.Add(objParams(0))
 
         CrystalReportViewer1.ParameterFieldInfo = _paramFields
         ' The report shown before is closed, so each preview releases the one it replaces.
         If CrystalReportViewer1.ReportSource IsNot Nothing Then CType(CrystalReportViewer1.ReportSource, ReportDocument).Close()
-        CrystalReportViewer1.ReportSource = objSettingReport
+        CrystalReportViewer1.ReportSource = objReport
 
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.ServerName = CFDataSource
         CrystalReportViewer1.LogOnInfo(0).ConnectionInfo.DatabaseName = CFDatabase
